@@ -1,0 +1,39 @@
+Namespace Common
+Class Layout
+
+    ''' <summary>
+    ''' コントロールのスプレッドシートの再描画を抑制します.
+    ''' </summary>
+    ''' <param name="control">レイアウトを調整する</param>
+    Friend Overloads Shared Sub SuspendLayout(ByVal control As Control)
+        ' Each call must be paired with ResumeLayout, or the control stays unpainted.
+        SendMessageA(control.Handle, WM_SETREDRAW, 0, CType(0, IntPtr))
+    End Sub
+
+    ''' <summary>
+    ''' コントロールのスプレッドシートの再描画を許可します.
+    ''' </summary>
+    ''' <param name="control">レイアウトを調整する</param>
+    Friend Overloads Shared Sub ResumeLayout(ByVal control As Control)
+        ' This re-enables redrawing but does not repaint, so pending changes may need an explicit
+        ' refresh.
+        SendMessageA(control.Handle, WM_SETREDRAW, -1, CType(0, IntPtr))
+    End Sub
+
+    ''' <summary>
+    ''' WM_SETREDRAW定数.
+    ''' </summary>
+    Private Shared WM_SETREDRAW As Integer = &H000B
+
+    ''' <summary>
+    ''' SendMessageA
+    ''' </summary>
+    Private Declare Function SendMessageA Lib "user32.dll" ( _
+        ByVal hWnd As IntPtr, _
+        ByVal wMsg As Int16, _
+        ByVal wParam As Int16, _
+        ByRef lParam As IntPtr _
+    ) As Integer
+
+End Class
+End Namespace
