@@ -577,6 +577,7 @@ Public Class MainForm
             ' the existing master file as it was. False overwrites, and Shift_JIS matches the
             ' reader.
             sw = New StreamWriter(comboJsonPath, False, System.Text.Encoding.GetEncoding("Shift_JIS"))
+            sw.NewLine = ControlChars.CrLf
             Dim combo As ComboInfo
             For Each combo In comboList
                 sw.WriteLine(combo.Serialize)
@@ -1059,6 +1060,7 @@ Public Class MainForm
                     System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(path))
                 End If
                 sw = New StreamWriter(path, False, Declares.Encoding_SJIS)
+                sw.NewLine = ControlChars.CrLf
 
                 ' The @Limit line goes first. LoadUserComboData recognises it as a setting by its
                 ' "@" prefix.
@@ -1108,6 +1110,7 @@ Public Class MainForm
                 System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(path))
             End If
             sw = New StreamWriter(path, False, Declares.Encoding_SJIS)
+            sw.NewLine = ControlChars.CrLf
 
             For Each cardNo In _userCardNoList
                 currentData = CStr(cardNo)

@@ -1,0 +1,28 @@
+Public Class UserFileTests
+
+    <Fact>
+    Public Sub CloseWritesUserFilesThatLoadBack()
+        NewWorkDir()
+        WriteLines("dat/Combo.txt", Master)
+        WriteLines("user/Card.txt", "9", "2", "10", "8")
+        Dim f As MainForm = LoadForm()
+        f.PtLimit200RadioButton.Checked = True
+        Dim rows As DataRowCollection = CType(Field(f, "_comboMasterDt"), DataTable).Rows
+        rows(1)("IsSelected") = True
+        rows(3)("IsFavorite") = True
+        rows(3)("IsSelected") = True
+        CloseForm(f)
+
+        Assert.Equal("2" & vbCrLf & "8" & vbCrLf & "9" & vbCrLf & "10" & vbCrLf, File.ReadAllText("user/Card.txt", Sjis))
+        Assert.Equal("@Limit" & vbTab & "200" & vbCrLf & "空" & vbTab & "1" & vbTab & "0" & vbCrLf & "秘宝" & vbTab & "1" & vbTab & "1" & vbCrLf,
+                     File.ReadAllText("user/Combo.txt", Sjis))
+
+        Dim g As MainForm = LoadForm()
+        Assert.True(g.PtLimit200RadioButton.Checked)
+        Assert.Equal({"空", "秘宝"}, Column(g.ComboDataGridView, "Column2"))
+        Assert.Equal({"True", "True"}, Column(g.ComboDataGridView, "Column6"))
+        Assert.Equal({"False", "True"}, Column(g.ComboDataGridView, "Column15"))
+        Assert.Equal({"", "○"}, Column(g.ComboDataGridView, "Column16"))
+    End Sub
+
+End Class
