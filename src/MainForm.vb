@@ -203,6 +203,7 @@ Public Class MainForm
             ' runs.
             Dim sr As New StreamReader(Declares.Path_ComboDataFile, System.Text.Encoding.GetEncoding("Shift_JIS"))
             Dim fileBody As String = sr.ReadToEnd
+            sr.Close()
             Dim lines As String() = fileBody.Split(ControlChars.CrLf)
             Dim line As String
             _comboMasterList = New ArrayList
