@@ -973,6 +973,14 @@ Public Class MainForm
 
         Me.CardDataGridView.AutoGenerateColumns = False
         Me.CardDataGridView.DataSource = dv
+        For Each row As DataGridViewRow In Me.CardDataGridView.Rows
+            Select Case CInt(DirectCast(row.DataBoundItem, DataRowView)("CategoryGroup"))
+                Case 1 : row.DefaultCellStyle = _cellStyle_Ibutsu
+                Case 2 : row.DefaultCellStyle = _cellStyle_Takara
+                Case 3 : row.DefaultCellStyle = _cellStyle_Seibutsu
+                Case 4 : row.DefaultCellStyle = _cellStyle_Chiri
+            End Select
+        Next
 
 
         Me.CardDataGridView.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
