@@ -659,9 +659,9 @@ Public Class MainForm
 
     Private Sub Bonus3CheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bonus3CheckBox.CheckedChanged
         Dim isChecked As Boolean = DirectCast(sender, CheckBox).Checked
-        Me.Bonus18ptCheckBox.Checked = False
-        Me.Bonus24ptCheckBox.Checked = False
-        Me.Bonus30ptCheckBox.Checked = False
+        Me.Bonus18ptCheckBox.Checked = isChecked
+        Me.Bonus24ptCheckBox.Checked = isChecked
+        Me.Bonus30ptCheckBox.Checked = isChecked
 
     End Sub
 
@@ -738,7 +738,7 @@ Public Class MainForm
             Me.BonusChangeCheckBox.Checked = False
             Me.CardOpenCheckBox.Checked = False
             Me.CardShuffleCheckBox.Checked = False
-            Me.Bonus20ptCheckBox.Checked = False
+            Me.CardSelectCheckBox.Checked = False
         Else
             Me.BonusChangeCheckBox.Checked = True
             Me.CardOpenCheckBox.Checked = True
