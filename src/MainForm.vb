@@ -1205,6 +1205,7 @@ Public Class MainForm
             ' The view filters on this copy, so ticking IsCardHave in the grid keeps the row in
             ' the filtered view until the next DisplayCardList.
             dr("IsCardHave_Filter") = dr("IsCardHave")
+            dr.EndEdit()
 
         Next
 

@@ -15,4 +15,29 @@ Public Class CardListTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub CardTickedInTheGridIsSeenByTheFiltersAndTheComboGrid()
+        NewWorkDir()
+        WriteLines("dat/Combo.txt", Master)
+        WriteLines("user/Card.txt", "1")
+        Dim f As MainForm = LoadForm()
+        f.CardFilterComboSelectedCheckBox.Checked = False
+        f.CardFilterCategoryComboBox.Text = "地理"
+        ' A click on the first row's 所持 box: the cell goes into edit, its value toggled.
+        Dim cell As DataGridViewCell = f.CardDataGridView.Rows(0).Cells("Column18")
+        f.CardDataGridView.CurrentCell = cell
+        f.CardDataGridView.BeginEdit(False)
+        DirectCast(cell, IDataGridViewEditingCell).EditingCellFormattedValue = True
+        DirectCast(cell, IDataGridViewEditingCell).EditingCellValueChanged = True
+
+        f.CardFilterNotHaveCheckBox.Checked = False
+        Assert.Equal({"砂漠", "港"}, Column(f.CardDataGridView, "Column13"))
+        f.CardFilterNotHaveCheckBox.Checked = True
+        f.CardFilterHaveCheckBox.Checked = False
+        Assert.Empty(f.CardDataGridView.Rows)
+        Invoke(f, "FilterCheckApply_Click", f.FilterCheckApply, EventArgs.Empty)
+        Assert.Equal({"港町"}, Column(f.ComboDataGridView, "Column2"))
+        Assert.Equal({"○"}, Column(f.ComboDataGridView, "Column16"))
+    End Sub
+
 End Class
