@@ -1176,6 +1176,7 @@ Public Class MainForm
                 End If
 
                 dr("IsCardHave") = IIf(isHave, "○", "")
+                dr.EndEdit()
 
             Next
         End If

@@ -35,8 +35,7 @@ Public Class CardListTests
         f.CardFilterNotHaveCheckBox.Checked = True
         f.CardFilterHaveCheckBox.Checked = False
         Assert.Empty(f.CardDataGridView.Rows)
-        Invoke(f, "FilterCheckApply_Click", f.FilterCheckApply, EventArgs.Empty)
-        Assert.Equal({"港町"}, Column(f.ComboDataGridView, "Column2"))
+        Assert.Equal({"港町"}, Search(f))
         Assert.Equal({"○"}, Column(f.ComboDataGridView, "Column16"))
     End Sub
 

@@ -30,4 +30,46 @@ Public Class ComboFilterTests
         Assert.True(f.Bonus20ptCheckBox.Checked)
     End Sub
 
+    <Fact>
+    Public Sub OwnershipAndPointFiltersKeepSelectedCombos()
+        NewWorkDir()
+        WriteLines("dat/Combo.txt", Master)
+        WriteLines("user/Card.txt", "1", "2", "3", "6", "7")
+        WriteLines("user/Combo.txt", "空" & vbTab & "1" & vbTab & "0")
+        ' Owned: 港町 and 海. 100 - 45 - (30 - 3) leaves 28pt, under every other combo.
+        Assert.Equal({"空"}, Column(LoadForm().ComboDataGridView, "Column2"))
+        Dim f As MainForm = LoadForm()
+        f.PtLimit150RadioButton.Checked = True
+        Assert.Equal({"港町", "空", "海"}, Search(f))
+        f.ComboFilterHaveOnlyCheckBox.Checked = False
+        Assert.Equal({"港町", "空", "海"}, Search(f))
+        f.PtLimitNoneRadioButton.Checked = True
+        Assert.Equal({"港町", "空", "海", "秘宝"}, Search(f))
+        f.ComboFilterSelectedComboCheckBox.Checked = False
+        f.ComboFilterHaveOnlyCheckBox.Checked = True
+        Assert.Equal({"港町", "海"}, Search(f))
+    End Sub
+
+    <Fact>
+    Public Sub EffectBoxesFilterByTagAndFavouritesAreForcedIn()
+        NewWorkDir()
+        WriteLines("dat/Combo.txt", Master)
+        WriteLines("user/Combo.txt", "空" & vbTab & "1" & vbTab & "0")
+        Dim f As MainForm = LoadForm()
+        For Each box As CheckBox In {f.ComboFilterHaveOnlyCheckBox, f.ComboFilterPointLimitOnlyCheckBox, f.ComboFilterSelectedComboCheckBox, f.ComboFilterFavoriteCheckbox}
+            box.Checked = False
+        Next
+        Assert.Equal({"港町", "空", "海", "秘宝"}, Search(f))
+        f.Bonus4ptCheckBox.Checked = True
+        f.DownYouCheckBox.Checked = True
+        Assert.Equal({"港町", "海"}, Search(f))
+
+        ' A favourite ticked in the お気に column stays in the view, as the selected 空 does.
+        f.ComboDataGridView.Rows(0).Cells("Column15").Value = True
+        f.Bonus4ptCheckBox.Checked = False
+        f.ComboFilterSelectedComboCheckBox.Checked = True
+        f.ComboFilterFavoriteCheckbox.Checked = True
+        Assert.Equal({"港町", "空", "海"}, Search(f))
+    End Sub
+
 End Class

@@ -72,6 +72,14 @@ Friend Module Fixture
     End Sub
 
     ''' <summary>
+    ''' Clicks 検索 and gives the names of the combos the grid then shows.
+    ''' </summary>
+    Friend Function Search(ByVal f As MainForm) As String()
+        Invoke(f, "FilterCheckApply_Click", f.FilterCheckApply, EventArgs.Empty)
+        Return Column(f.ComboDataGridView, "Column2")
+    End Function
+
+    ''' <summary>
     ''' The values of one column of a grid's rows, as shown.
     ''' </summary>
     Friend Function Column(ByVal grid As DataGridView, ByVal name As String) As String()
