@@ -1,6 +1,34 @@
 Public Class CardListTests
 
     <Fact>
+    Public Sub CardListIsSortedAndEachFilterNarrowsIt()
+        NewWorkDir()
+        WriteLines("dat/Combo.txt", Master)
+        WriteLines("user/Card.txt", "3", "8")
+        WriteLines("user/Combo.txt", "空" & vbTab & "1" & vbTab & "0")
+        Dim f As MainForm = LoadForm()
+        Invoke(f, "CardListTabPage_Enter", f.CardListTabPage, EventArgs.Empty)
+        Assert.Equal({"遺跡", "象", "鷹"}, Column(f.CardDataGridView, "Column13"))
+        Assert.Equal({"○", "○", "○"}, Column(f.CardDataGridView, "Column17"))
+        Assert.Equal({"False", "False", "True"}, Column(f.CardDataGridView, "Column18"))
+
+        ' Group up, points down, then number down (木 7 before 鷹 3, both 5pt).
+        f.CardFilterComboSelectedCheckBox.Checked = False
+        Assert.Equal({"寺", "遺跡", "金", "絵", "鯨", "象", "木", "鷹", "砂漠", "港"}, Column(f.CardDataGridView, "Column13"))
+        f.CardFilterNotHaveCheckBox.Checked = False
+        Assert.Equal({"寺", "鷹"}, Column(f.CardDataGridView, "Column13"))
+        f.CardFilterHaveCheckBox.Checked = False
+        Assert.Equal(10, f.CardDataGridView.Rows.Count)
+        f.CardFilterNotHaveCheckBox.Checked = True
+        Assert.Equal({"遺跡", "金", "絵", "鯨", "象", "木", "砂漠", "港"}, Column(f.CardDataGridView, "Column13"))
+        f.CardFilterHaveCheckBox.Checked = True
+        f.CardFilterCategoryComboBox.Text = "地理"
+        Assert.Equal({"砂漠", "港"}, Column(f.CardDataGridView, "Column13"))
+        f.CardFilterCategoryComboBox.Text = "　　地理"
+        Assert.Equal({"砂漠"}, Column(f.CardDataGridView, "Column13"))
+    End Sub
+
+    <Fact>
     Public Sub RowsTakeTheStyleOfTheirGroup()
         NewWorkDir()
         WriteLines("dat/Combo.txt", Master)

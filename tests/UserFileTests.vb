@@ -25,4 +25,19 @@ Public Class UserFileTests
         Assert.Equal({"", "○"}, Column(g.ComboDataGridView, "Column16"))
     End Sub
 
+    <Fact>
+    Public Sub UserComboFileSetsTheLimitAndSkipsShortLines()
+        NewWorkDir()
+        ' Each @Limit value checks its radio, which sets the label; an unknown one leaves 100pt.
+        For Each limit As String() In {({"None", "---"}), ({"200", "200"}), ({"150", "150"}), ({"100", "100"}), ({"75", "100"})}
+            WriteLines("user/Combo.txt", "@Limit" & vbTab & limit(0), "港町" & vbTab & "1", "空" & vbTab & "1" & vbTab & "1", "海" & vbTab & "0" & vbTab & "1")
+            Dim f As New MainForm
+            f.PtLimit150RadioButton.Checked = limit(0) = "100"
+            Invoke(f, "LoadUserComboData")
+            Assert.Equal(limit(1), f.PointLimitLabel.Text)
+            Assert.Equal({"空"}, CType(Field(f, "_userComboName_Selected"), ArrayList).ToArray())
+            Assert.Equal({"空", "海"}, CType(Field(f, "_userComboName_Favorite"), ArrayList).ToArray())
+        Next
+    End Sub
+
 End Class
