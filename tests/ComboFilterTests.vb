@@ -37,8 +37,8 @@ Public Class ComboFilterTests
         WriteLines("user/Card.txt", "1", "2", "3", "6", "7")
         WriteLines("user/Combo.txt", "空" & vbTab & "1" & vbTab & "0")
         ' Owned: 港町 and 海. 100 - 45 - (30 - 3) leaves 28pt, under every other combo.
-        Assert.Equal({"空"}, Column(LoadForm().ComboDataGridView, "Column2"))
         Dim f As MainForm = LoadForm()
+        Assert.Equal({"空"}, Column(f.ComboDataGridView, "Column2"))
         f.PtLimit150RadioButton.Checked = True
         Assert.Equal({"港町", "空", "海"}, Search(f))
         f.ComboFilterHaveOnlyCheckBox.Checked = False
