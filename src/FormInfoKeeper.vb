@@ -139,7 +139,7 @@ Public Class FormInfoKeeper
     ''' </summary>
     Private Sub Form_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        Me._windowState = Me._windowState
+        Me._windowState = Me._form.WindowState
 
         'ノーマルの場合
         If Not (Me._form.WindowState = FormWindowState.Normal) Then Exit Sub

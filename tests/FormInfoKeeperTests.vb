@@ -20,6 +20,13 @@ Public Class FormInfoKeeperTests
         f.Close()
         Dim lines As String() = File.ReadAllLines(ini)
         Assert.Equal({"[Other]", "Top=1", "[Keeper]", "Top=50", "Left=60", "Height=310", "Width=420", "Mode=2", "WindowState=0"}, lines)
+
+        Dim g As New Form With {.Name = "Keeper"}
+        Dim restored As New FormInfoKeeper(g, ini, g.Name)
+        g.WindowState = FormWindowState.Maximized
+        g.Width = 500
+        CloseForm(g)
+        Assert.Equal({"Height=310", "Width=420", "Mode=2", "WindowState=2"}, File.ReadAllLines(ini).Skip(5).ToArray())
     End Sub
 
 End Class
