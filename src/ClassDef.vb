@@ -210,9 +210,9 @@ Class ComboInfo
     ''' 直列化されたComboInfoデータを取り込む
     ''' </summary>
     Sub New(ByVal serializedString As String)
-        ' Trimming the whole line also strips a leading tab, so an empty EffectCode would shift
-        ' every later field. No field may contain a tab.
-        Dim spl() As String = serializedString.Trim().Split(ControlChars.Tab)
+        ' Only line-end characters are trimmed, so the leading tab of an empty EffectCode stays.
+        ' No field may contain a tab.
+        Dim spl() As String = serializedString.Trim(ControlChars.Cr, ControlChars.Lf).Split(ControlChars.Tab)
         ' Inc adds before returning, so starting at -1 makes the first read spl(0).
         Dim idx As Int32 = -1
         EffectCode = spl(Inc(idx)).Trim()

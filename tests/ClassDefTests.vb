@@ -42,6 +42,10 @@ Public Class ClassDefTests
         Dim short12 As New ComboInfo("+4pt	ボーナス+4	港町	自分	1	15	港	10	2	16	砂漠	20")
         Assert.Equal({30, 2}, {short12.TotalPoint, short12.CardCount})
         Assert.Equal(Master(0), short12.Serialize())
+
+        ' An empty effect code keeps its place, after the line feed that the reader leaves.
+        Dim noCode As String = Master(1).Substring(Master(1).IndexOf(vbTab))
+        Assert.Equal(noCode, New ComboInfo(vbLf & noCode).Serialize())
     End Sub
 
 End Class
