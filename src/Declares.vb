@@ -39,22 +39,20 @@ Class Declares
 
     Friend Shared ReadOnly Property Path_ComboDataFile As String
         Get
-            ' Joined to the bare folder name, not to the program folder, so it resolves against
-            ' the current working directory.
-            Return System.IO.Path.Combine(DirName_MasterData, FileName_ComboData)
+            Return System.IO.Path.Combine(Path_MasterDataDir, FileName_ComboData)
         End Get
     End Property
 
     Friend Shared ReadOnly Property Path_UserCardFile As String
         Get
-            Return System.IO.Path.Combine(DirName_UserData, FileName_UserCardData)
+            Return System.IO.Path.Combine(Path_UserDataDir, FileName_UserCardData)
         End Get
     End Property
 
     Friend Shared ReadOnly Property Path_UserComboFile As String
         Get
             ' Same file name as the master combo file; only the folder tells the two apart.
-            Return System.IO.Path.Combine(DirName_UserData, FileName_UserComboData)
+            Return System.IO.Path.Combine(Path_UserDataDir, FileName_UserComboData)
         End Get
     End Property
 

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Text
 
 ''' <summary>
-''' Builds a MainForm behind the expiry check, in a working folder of its own.
+''' Builds a MainForm behind the expiry check, on data in the program's folder.
 ''' </summary>
 Friend Module Fixture
 
@@ -19,11 +19,14 @@ Friend Module Fixture
         "+18pt" & vbTab & "ボーナス+18" & vbTab & "秘宝" & vbTab & "自分" & vbTab & "8	2	寺	50	9	6	金	40	10	14	鯨	30"}
 
     ''' <summary>
-    ''' A new empty working folder, made current.
+    ''' The program's own folder, where it keeps its data, cleared of that data and made current.
     ''' </summary>
     Friend Function NewWorkDir() As String
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "obnoro-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(dir)
+        Dim dir As String = Path.GetDirectoryName(GetType(MainForm).Assembly.Location)
+        For Each name As String In {"dat", "user"}
+            If Directory.Exists(Path.Combine(dir, name)) Then Directory.Delete(Path.Combine(dir, name), True)
+        Next
+        File.Delete(Path.Combine(dir, "OBNORO.ini"))
         Environment.CurrentDirectory = dir
         Return dir
     End Function
@@ -46,7 +49,7 @@ Friend Module Fixture
 
     ''' <summary>
     ''' The steps MainForm_Load runs before its expiry check, in its order, on the files in the
-    ''' working folder. The window keeper uses an .ini in the working folder.
+    ''' program's folder. The window keeper uses an .ini there too.
     ''' </summary>
     Friend Function LoadForm() As MainForm
         Dim f As New MainForm
