@@ -489,6 +489,7 @@ Public Class MainForm
             If File.Exists(selectedPath) = False Then
 
                 MsgBox("ソースファイルが選択されていません。", MsgBoxStyle.Information)
+                Return
 
             End If
 
@@ -853,6 +854,10 @@ Public Class MainForm
         resultPt = CInt(Me.PointLimitLabel.Text) - currPoint
         Dim resultCount As Integer
         resultCount = CInt(Me.CountMaxLabel.Text) - currCount
+        If resultCount = 0 Then
+            Me.RestPtAvgLabel.Text = "----"
+            Return
+        End If
         Dim restPtAvg As Double
         ' Integer / Integer gives a Double in VB. Example: a limit of 100 with 60 pt on 3 of 30
         ' cards gives 40 / 27 ≈ 1.48, shown as "1.5".

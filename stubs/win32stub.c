@@ -120,7 +120,7 @@ int WritePrivateProfileStringA(const char *app, const char *key, const char *val
     return 1;
 }
 
-int SendMessageA(void *hWnd, short wMsg, short wParam, void **lParam)
+int SendMessageA(void *hWnd, int wMsg, void *wParam, void **lParam)
 {
     return 0;
 }

@@ -7,7 +7,7 @@ Class Layout
     ''' <param name="control">レイアウトを調整する</param>
     Friend Overloads Shared Sub SuspendLayout(ByVal control As Control)
         ' Each call must be paired with ResumeLayout, or the control stays unpainted.
-        SendMessageA(control.Handle, WM_SETREDRAW, 0, CType(0, IntPtr))
+        SendMessageA(control.Handle, WM_SETREDRAW, CType(0, IntPtr), CType(0, IntPtr))
     End Sub
 
     ''' <summary>
@@ -17,7 +17,7 @@ Class Layout
     Friend Overloads Shared Sub ResumeLayout(ByVal control As Control)
         ' This re-enables redrawing but does not repaint, so pending changes may need an explicit
         ' refresh.
-        SendMessageA(control.Handle, WM_SETREDRAW, -1, CType(0, IntPtr))
+        SendMessageA(control.Handle, WM_SETREDRAW, CType(-1, IntPtr), CType(0, IntPtr))
     End Sub
 
     ''' <summary>
@@ -30,8 +30,8 @@ Class Layout
     ''' </summary>
     Private Declare Function SendMessageA Lib "user32.dll" ( _
         ByVal hWnd As IntPtr, _
-        ByVal wMsg As Int16, _
-        ByVal wParam As Int16, _
+        ByVal wMsg As Int32, _
+        ByVal wParam As IntPtr, _
         ByRef lParam As IntPtr _
     ) As Integer
 
