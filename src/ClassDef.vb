@@ -174,7 +174,7 @@ Class ComboInfo
     Friend EffectDetail As String = ""
     Friend CardInfo1 As New CardInfo
     Friend CardInfo2 As New CardInfo
-    Friend Cardinfo3 As New CardInfo
+    Friend CardInfo3 As New CardInfo
 
     ''' <summary>
     ''' 合計点数
@@ -185,7 +185,7 @@ Class ComboInfo
             ' A slot with no card keeps CardPoint 0, so it adds nothing to the total.
             If IsNumeric(CardInfo1.CardPoint) Then p += CardInfo1.CardPoint
             If IsNumeric(CardInfo2.CardPoint) Then p += CardInfo2.CardPoint
-            If IsNumeric(Cardinfo3.CardPoint) Then p += Cardinfo3.CardPoint
+            If IsNumeric(CardInfo3.CardPoint) Then p += CardInfo3.CardPoint
             Return p
         End Get
     End Property
@@ -197,7 +197,7 @@ Class ComboInfo
             ' Slots are counted by a non-blank name, not by CardNo.
             If CardInfo1.CardName.Trim().Length > 0 Then cnt += 1
             If CardInfo2.CardName.Trim().Length > 0 Then cnt += 1
-            If Cardinfo3.CardName.Trim().Length > 0 Then cnt += 1
+            If CardInfo3.CardName.Trim().Length > 0 Then cnt += 1
             Return cnt
         End Get
     End Property
@@ -233,10 +233,10 @@ Class ComboInfo
         ' The third card is read only when fields remain past index 11. Once started, all four of
         ' its fields must be present.
         If spl.Length - 1 > idx Then
-            Cardinfo3.CardNo = CInt(spl(Inc(idx)))
-            Cardinfo3.Category = CInt(spl(Inc(idx)))
-            Cardinfo3.CardName = spl(Inc(idx))
-            Cardinfo3.CardPoint = CInt(spl(Inc(idx)))
+            CardInfo3.CardNo = CInt(spl(Inc(idx)))
+            CardInfo3.Category = CInt(spl(Inc(idx)))
+            CardInfo3.CardName = spl(Inc(idx))
+            CardInfo3.CardPoint = CInt(spl(Inc(idx)))
         End If
     End Sub
 
@@ -259,10 +259,10 @@ Class ComboInfo
         ret &= vbTab & CStr(CardInfo2.CardPoint)
         ' All 16 fields are always written. An empty third card becomes "0, 0, empty, 0", which
         ' reads back as a default card.
-        ret &= vbTab & CStr(Cardinfo3.CardNo)
-        ret &= vbTab & CStr(Cardinfo3.Category)
-        ret &= vbTab & Cardinfo3.CardName
-        ret &= vbTab & CStr(Cardinfo3.CardPoint)
+        ret &= vbTab & CStr(CardInfo3.CardNo)
+        ret &= vbTab & CStr(CardInfo3.Category)
+        ret &= vbTab & CardInfo3.CardName
+        ret &= vbTab & CStr(CardInfo3.CardPoint)
         Return ret
     End Function
 

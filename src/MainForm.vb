@@ -249,10 +249,10 @@ Public Class MainForm
                 dr("CardCount") = combo.CardCount
                 dr("CategoryCaption1") = combo.CardInfo1.CategoryName
                 dr("CategoryCaption2") = combo.CardInfo2.CategoryName
-                dr("CategoryCaption3") = combo.Cardinfo3.CategoryName
+                dr("CategoryCaption3") = combo.CardInfo3.CategoryName
                 dr("CardCaption1") = combo.CardInfo1.CardCaption
                 dr("CardCaption2") = combo.CardInfo2.CardCaption
-                dr("CardCaption3") = combo.Cardinfo3.CardCaption
+                dr("CardCaption3") = combo.CardInfo3.CardCaption
                 ' The serialized combo is kept in the row, so later passes rebuild ComboInfo from
                 ' the row itself without a separate list kept in step with the table.
                 dr("ComboInfo") = combo.Serialize
@@ -321,22 +321,22 @@ Public Class MainForm
                         End If
                     End If
                 End If
-                If combo.Cardinfo3 Is Nothing = False Then
-                    If combo.Cardinfo3.CardName.Length > 0 Then
-                        If used.Contains(combo.Cardinfo3.CardNo) = False Then
+                If combo.CardInfo3 Is Nothing = False Then
+                    If combo.CardInfo3.CardName.Length > 0 Then
+                        If used.Contains(combo.CardInfo3.CardNo) = False Then
                             dr3 = cardDt.NewRow
                             dr3("IsComboSelected") = ""
                             dr3("IsCardHave") = False
-                            dr3("CardNo") = combo.Cardinfo3.CardNo
-                            dr3("CategoryGroup") = combo.Cardinfo3.CategoryGroup
-                            dr3("CategoryGroupCaption") = combo.Cardinfo3.CategoryGroupName
-                            dr3("Category") = combo.Cardinfo3.Category
-                            dr3("CategoryCaption") = combo.Cardinfo3.CategoryName
-                            dr3("CardName") = combo.Cardinfo3.CardName
-                            dr3("CardPoint") = combo.Cardinfo3.CardPoint
-                            dr3("CardInfo") = combo.Cardinfo3.Serialize
+                            dr3("CardNo") = combo.CardInfo3.CardNo
+                            dr3("CategoryGroup") = combo.CardInfo3.CategoryGroup
+                            dr3("CategoryGroupCaption") = combo.CardInfo3.CategoryGroupName
+                            dr3("Category") = combo.CardInfo3.Category
+                            dr3("CategoryCaption") = combo.CardInfo3.CategoryName
+                            dr3("CardName") = combo.CardInfo3.CardName
+                            dr3("CardPoint") = combo.CardInfo3.CardPoint
+                            dr3("CardInfo") = combo.CardInfo3.Serialize
                             cardDt.Rows.Add(dr3)
-                            used.Add(combo.Cardinfo3.CardNo)
+                            used.Add(combo.CardInfo3.CardNo)
                         End If
                     End If
                 End If
@@ -558,10 +558,10 @@ Public Class MainForm
                                 curr.CardInfo2.CardName = match.Groups(4).Value
                                 curr.CardInfo2.CardPoint = CInt(match.Groups(5).Value)
                             Case 2
-                                curr.Cardinfo3.Category = CInt(match.Groups(1).Value)
-                                curr.Cardinfo3.CardNo = CInt(match.Groups(2).Value)
-                                curr.Cardinfo3.CardName = match.Groups(4).Value
-                                curr.Cardinfo3.CardPoint = CInt(match.Groups(5).Value)
+                                curr.CardInfo3.Category = CInt(match.Groups(1).Value)
+                                curr.CardInfo3.CardNo = CInt(match.Groups(2).Value)
+                                curr.CardInfo3.CardName = match.Groups(4).Value
+                                curr.CardInfo3.CardPoint = CInt(match.Groups(5).Value)
                         End Select
                     Next
 
@@ -832,10 +832,10 @@ Public Class MainForm
                         currCount += 1
                     End If
                 End If
-                If co.Cardinfo3.CardNo > 0 Then
-                    If _selectedCombosCardNo.Contains(co.Cardinfo3.CardNo) = False Then
-                        _selectedCombosCardNo.Add(co.Cardinfo3.CardNo)
-                        currPoint += co.Cardinfo3.CardPoint
+                If co.CardInfo3.CardNo > 0 Then
+                    If _selectedCombosCardNo.Contains(co.CardInfo3.CardNo) = False Then
+                        _selectedCombosCardNo.Add(co.CardInfo3.CardNo)
+                        currPoint += co.CardInfo3.CardPoint
                         currCount += 1
                     End If
                 End If
@@ -1174,8 +1174,8 @@ Public Class MainForm
                         isHave = False
                     End If
                 End If
-                If co.Cardinfo3.CardName.Length > 0 Then
-                    If _userCardNoList.Contains(co.Cardinfo3.CardNo) = False Then
+                If co.CardInfo3.CardName.Length > 0 Then
+                    If _userCardNoList.Contains(co.CardInfo3.CardNo) = False Then
                         isHave = False
                     End If
                 End If

@@ -33,7 +33,7 @@ Public Class ClassDefTests
         Next
         Dim three As New ComboInfo(Master(1))
         Assert.Equal({"自分強化", "強化", "空", "自分"}, {three.EffectCode, three.EffectCaption, three.ComboName, three.EffectDetail})
-        Assert.Equal({"鷹", "象", "遺跡"}, {three.CardInfo1.CardName, three.CardInfo2.CardName, three.Cardinfo3.CardName})
+        Assert.Equal({"鷹", "象", "遺跡"}, {three.CardInfo1.CardName, three.CardInfo2.CardName, three.CardInfo3.CardName})
         Assert.Equal({45, 3}, {three.TotalPoint, three.CardCount})
         Dim two As New ComboInfo(Master(0))
         Assert.Equal({30, 2}, {two.TotalPoint, two.CardCount})
