@@ -201,7 +201,7 @@ Public Class MainForm
             ' Each non-blank line holds one serialized combo, as written by
             ' ComboDataReadButton_Click. Without the file both tables stay Nothing and no summary
             ' runs.
-            Dim sr As New StreamReader(Declares.Path_ComboDataFile, System.Text.Encoding.GetEncoding("Shift_JIS"))
+            Dim sr As New StreamReader(Declares.Path_ComboDataFile, Declares.Encoding_SJIS)
             Dim fileBody As String = sr.ReadToEnd
             sr.Close()
             Dim lines As String() = fileBody.Split(ControlChars.CrLf)
@@ -477,7 +477,7 @@ Public Class MainForm
     '--------------------------------------------------------------------------------------------------------------
     Private Sub ComboDataReadButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboDataReadButton.Click
 
-        Dim comboJsonPath As String = Declares.Path_ComboDataFile
+        Dim comboDataPath As String = Declares.Path_ComboDataFile
 
         Dim line, fileBody, selectedPath As String
         Dim lines As String()
@@ -493,7 +493,7 @@ Public Class MainForm
 
             End If
 
-            Dim sr As New StreamReader(selectedPath, System.Text.Encoding.GetEncoding("shift_jis"))
+            Dim sr As New StreamReader(selectedPath, Declares.Encoding_SJIS)
             fileBody = sr.ReadToEnd
             lines = fileBody.Split(ControlChars.CrLf)
             sr.Close()
@@ -571,14 +571,14 @@ Public Class MainForm
 
             Next
 
-            If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(comboJsonPath)) = False Then
-                System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(comboJsonPath))
+            If System.IO.Directory.Exists(System.IO.Path.GetDirectoryName(comboDataPath)) = False Then
+                System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(comboDataPath))
             End If
 
             ' The writer opens only after the whole source is parsed, so a parse failure leaves
             ' the existing master file as it was. False overwrites, and Shift_JIS matches the
             ' reader.
-            sw = New StreamWriter(comboJsonPath, False, System.Text.Encoding.GetEncoding("Shift_JIS"))
+            sw = New StreamWriter(comboDataPath, False, Declares.Encoding_SJIS)
             sw.NewLine = ControlChars.CrLf
             Dim combo As ComboInfo
             For Each combo In comboList
