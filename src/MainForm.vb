@@ -764,7 +764,7 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub DataGridView1_CurrentCellDirtyStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboDataGridView.CurrentCellDirtyStateChanged
+    Private Sub ComboDataGridView_CurrentCellDirtyStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboDataGridView.CurrentCellDirtyStateChanged
         ' Committing at once makes a checkbox click raise CellValueChanged immediately, instead of
         ' when the cell loses focus.
         If Me.ComboDataGridView.IsCurrentCellDirty = True Then
@@ -772,7 +772,7 @@ Public Class MainForm
         End If
     End Sub
 
-    Private Sub DataGridView1_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ComboDataGridView.CellValueChanged
+    Private Sub ComboDataGridView_CellValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ComboDataGridView.CellValueChanged
 
         If e.RowIndex < 0 Then Return
 
@@ -1001,7 +1001,7 @@ Public Class MainForm
     End Sub
 
     Private Sub CardDataGridView_CellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles CardDataGridView.CellMouseClick
-        '　CardDataGridView_CurrentCellDirtyStateChangeed を見よ
+        '　CardDataGridView_CurrentCellDirtyStateChanged を見よ
     End Sub
 
     Private Sub CardDataGridView_CurrentCellDirtyStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CardDataGridView.CurrentCellDirtyStateChanged
