@@ -20,8 +20,7 @@ Class CardInfo
             If Category <= 0 Then Return 0
             ' Category converts to its decimal text for the lookup, e.g. 12 gives "12", then group
             ' 3, shown as "生物".
-            Dim cNo As Int32 = GetCategoryGroupNo(Category)
-            Return cNo
+            Return GetCategoryGroupNo(Category)
         End Get
     End Property
 
@@ -79,8 +78,7 @@ Class CardInfo
     ''' </summary>
     Private Function GetCategoryGroupNo(ByVal CategoryCode As String) As Int32
         Dim no As Int32 = 0
-        Dim cate As String = CategoryCode
-        Select Case cate
+        Select Case CategoryCode
             Case "1" : no = 1
             Case "2" : no = 1
             Case "3" : no = 1
@@ -150,7 +148,6 @@ Class CardInfo
     ''' </summary>
     Friend Function Serialize() As String
         Dim ret As String = ""
-        ret = ""
         ret &= CardNo.ToString()
         ret &= "," & Category.ToString()
         ret &= "," & CardName

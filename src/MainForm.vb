@@ -605,7 +605,7 @@ Public Class MainForm
         DisplayComboMaster()
     End Sub
 
-    '3.3 ポイント制約
+    'ポイント制約
     Private Sub PtLimitNoneRadioButton_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PtLimitNoneRadioButton.CheckedChanged
         ' "---" is not numeric. The summary then shows no average and the point filter is skipped.
         Me.PointLimitLabel.Text = "---"
@@ -630,7 +630,7 @@ Public Class MainForm
         SelectedComboSummaryCalc()
     End Sub
 
-    '3.4 ボーナス
+    'ボーナス
     Private Sub Bonus2CheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bonus2CheckBox.CheckedChanged
         ' The child handlers are empty, so setting them here does not cascade back.
         Dim isChecked As Boolean = DirectCast(sender, CheckBox).Checked
@@ -678,7 +678,7 @@ Public Class MainForm
         '連動は3ptのみ
     End Sub
 
-    '3.2 効果
+    '効果
     Private Sub UpCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpCheckBox.CheckedChanged
         ' Toggles the pair: when both are checked both are cleared, otherwise both are checked.
         Dim allUndo As Boolean = True
@@ -784,10 +784,6 @@ Public Class MainForm
         ' toggle triggers the recount. IsFavorite changes (index 0) reach the table through
         ' binding and are saved only at exit.
         If e.ColumnIndex = 1 Then
-            Dim rowIndex As Integer
-            rowIndex = e.RowIndex
-
-
             SelectedComboSummaryCalc() '選択されたコンボの集計
 
         End If
